@@ -44,12 +44,10 @@ Public Class backup
                 cmd = New OleDbCommand(st, cn)
                 cmd.Parameters.AddWithValue("@period", style)
                 cmd.ExecuteNonQuery()
+                st = "update stock set open_bal=quantity"
+                cmd = New OleDbCommand(st, cn)
+                cmd.ExecuteNonQuery()
             End If
-            ' This runs whether or not the period already existed, so each click copies the
-            ' current quantity into open_bal again.
-            st = "update stock set open_bal=quantity"
-            cmd = New OleDbCommand(st, cn)
-            cmd.ExecuteNonQuery()
             MsgBox(" Database Updated.")
             ' The delete button is enabled only after opening balances are carried over.
             Button4.Enabled = True
