@@ -8,9 +8,9 @@ Namespace Global.System.Data.OleDb
     Friend Class OleDbConnection
         Friend ReadOnly Inner As SqliteConnection
 
-        ' The Provider key is ignored by SQLite; the native library wants the path with "/".
+        ' SQLite ignores the Provider key and takes the Data Source path.
         Public Sub New(ByVal connectionString As String)
-            Inner = New SqliteConnection(connectionString.Replace("\", "/"))
+            Inner = New SqliteConnection(connectionString)
         End Sub
 
         Public Sub Open()
