@@ -63,13 +63,13 @@ Public Class backup
         Dim x As Integer = 0
         Try
             MsgBox(Application.StartupPath)
-            My.Computer.FileSystem.CopyFile(System.Windows.Forms.Application.StartupPath + "\Account-1819.mdb", System.Windows.Forms.Application.StartupPath + "\DataBackup\Account-1819_" + Now.Date + ".mdb", True)
+            My.Computer.FileSystem.CopyFile(System.Windows.Forms.Application.StartupPath + "\Account-1819.mdb", System.Windows.Forms.Application.StartupPath + "\DataBackup\Account-1819_" + Replace(Now.Date, "/", "-") + ".mdb", True)
             If fd1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim fdir As String
                 fdir = fd1.SelectedPath
                 ' The file name holds only the date, so a second backup on the same day to the
                 ' same folder overwrites the first.
-                fn1 = fdir + "\" + "Account-1819_" + Now.Date + ".mdb"
+                fn1 = fdir + "\" + "Account-1819_" + Replace(Now.Date, "/", "-") + ".mdb"
                 Try
                     My.Computer.FileSystem.CopyFile(System.Windows.Forms.Application.StartupPath + "\Account-1819.mdb", fn1, True)
                     x = 0
@@ -101,7 +101,7 @@ Public Class backup
                     Try
                         ' The current file is saved first so the replaced data survives. If this
                         ' copy throws, the restore copy below never runs.
-                        My.Computer.FileSystem.CopyFile(System.Windows.Forms.Application.StartupPath + "\Account-1819.mdb", System.Windows.Forms.Application.StartupPath + "\DataBackup\Account-1819_" + Now.Date + ".mdb", True)
+                        My.Computer.FileSystem.CopyFile(System.Windows.Forms.Application.StartupPath + "\Account-1819.mdb", System.Windows.Forms.Application.StartupPath + "\DataBackup\Account-1819_" + Replace(Now.Date, "/", "-") + ".mdb", True)
                         My.Computer.FileSystem.CopyFile(fn, System.Windows.Forms.Application.StartupPath + "\Account-1819.mdb", True)
                     Catch ex As Exception
                         x = 1

@@ -46,7 +46,7 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("User=sa;Password=;Server=ADMIN-PC;Database=PMS;Connect Timeout=8000;MultipleA"& _ 
+         Global.System.Configuration.DefaultSettingValueAttribute("Integrated Security=True;Server=ADMIN-PC;Database=PMS;Connect Timeout=8000;MultipleA"& _ 
             "ctiveResultSets=true;Application Name=EntityFramework")>  _
         Public ReadOnly Property PMSEntities() As String
             Get
