@@ -23,14 +23,14 @@ Public Class backup
             Exit Sub
         End If
         ' This period text, e.g. "2024-2025", is the key matched against busi_year.period.
-        Dim style As String = y1.Text + "-" + y2.Text
+        Dim period As String = y1.Text + "-" + y2.Text
         If MessageBox.Show(" Confirm Stock Table Updation.", "Confirm", MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Cancel Then
             Exit Sub
         End If
         Try
             st = "select * from busi_year where period=?"
             adp = New OleDbDataAdapter(st, cn)
-            adp.SelectCommand.Parameters.AddWithValue("@period", Trim(style))
+            adp.SelectCommand.Parameters.AddWithValue("@period", Trim(period))
             Dim ds As New DataSet
             Dim i As Integer
             i = adp.Fill(ds, "busi")
@@ -42,7 +42,7 @@ Public Class backup
             Else
                 st = "insert into busi_year values(?,'Yes')"
                 cmd = New OleDbCommand(st, cn)
-                cmd.Parameters.AddWithValue("@period", style)
+                cmd.Parameters.AddWithValue("@period", period)
                 cmd.ExecuteNonQuery()
                 st = "update stock set open_bal=quantity"
                 cmd = New OleDbCommand(st, cn)
