@@ -4,16 +4,16 @@ Public Class backup
 
     Private Sub backup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         l1.Text = Now.Date
-        Dim a As Integer = Now.Date.Year
-        Dim b As Integer = Now.Date.Month
+        Dim year As Integer = Now.Date.Year
+        Dim month As Integer = Now.Date.Month
         ' The business year runs April to March, so from April on it starts this calendar year,
         ' otherwise last year. Example: 15 Feb 2025 gives 2024-2025, 10 Apr 2025 gives 2025-2026.
-        If (b >= 4) Then
-            y1.Text = a
-            y2.Text = a + 1
+        If (month >= 4) Then
+            y1.Text = year
+            y2.Text = year + 1
         Else
-            y1.Text = a - 1
-            y2.Text = a
+            y1.Text = year - 1
+            y2.Text = year
         End If
     End Sub
 
