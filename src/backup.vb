@@ -60,7 +60,7 @@ Public Class backup
 
     Private Sub backups_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles backups.Click
         Dim fn1 As String
-        Dim x As Integer = 0
+        Dim failed As Integer = 0
         Try
             MsgBox(Application.StartupPath)
             My.Computer.FileSystem.CopyFile(System.Windows.Forms.Application.StartupPath + "\Account-1819.mdb", System.Windows.Forms.Application.StartupPath + "\DataBackup\Account-1819_" + Replace(Now.Date, "/", "-") + ".mdb", True)
@@ -72,11 +72,11 @@ Public Class backup
                 fn1 = fdir + "\" + "Account-1819_" + Replace(Now.Date, "/", "-") + ".mdb"
                 Try
                     My.Computer.FileSystem.CopyFile(System.Windows.Forms.Application.StartupPath + "\Account-1819.mdb", fn1, True)
-                    x = 0
+                    failed = 0
                 Catch ex As Exception
-                    x = 1
+                    failed = 1
                 End Try
-                If x = 1 Then
+                If failed = 1 Then
                     MsgBox(" BackUp Failure. ")
                     Exit Sub
                 End If
@@ -89,7 +89,7 @@ Public Class backup
     End Sub
 
     Private Sub restores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles restores.Click
-        Dim x As Integer = 0
+        Dim failed As Integer = 0
         Try
             If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim fn As String
@@ -104,9 +104,9 @@ Public Class backup
                         My.Computer.FileSystem.CopyFile(System.Windows.Forms.Application.StartupPath + "\Account-1819.mdb", System.Windows.Forms.Application.StartupPath + "\DataBackup\Account-1819_" + Replace(Now.Date, "/", "-") + ".mdb", True)
                         My.Computer.FileSystem.CopyFile(fn, System.Windows.Forms.Application.StartupPath + "\Account-1819.mdb", True)
                     Catch ex As Exception
-                        x = 1
+                        failed = 1
                     End Try
-                    If x = 1 Then
+                    If failed = 1 Then
                         MsgBox(" Restore Failure. ")
                         Exit Sub
                     End If
