@@ -32,12 +32,12 @@ Public Class backup
             adp = New OleDbDataAdapter(st, cn)
             adp.SelectCommand.Parameters.AddWithValue("@period", Trim(period))
             Dim ds As New DataSet
-            Dim i As Integer
-            i = adp.Fill(ds, "busi")
+            Dim rows As Integer
+            rows = adp.Fill(ds, "busi")
             ' Fill opens and closes the connection itself, so the connection is still closed here
             ' and must be opened for the commands below.
             cn.Open()
-            If i <> 0 Then
+            If rows <> 0 Then
                 MsgBox(" The Business Year is Upto Date.")
             Else
                 st = "insert into busi_year values(?,'Yes')"
