@@ -10,7 +10,8 @@ Public Class JobTests
 
     Private ReadOnly dir As String = Application.StartupPath
     Private ReadOnly data As String = Path.Combine(dir, "Account-1819.mdb")
-    Private ReadOnly saved As String = Path.Combine(dir, "DataBackup", "Account-1819_" + Replace(Now.Date, "/", "-") + ".mdb")
+    Private ReadOnly backupName As String = "Account-1819_" + Replace(Now.Date, "/", "-") + ".mdb"
+    Private ReadOnly saved As String = Path.Combine(dir, "DataBackup", backupName)
     Private ReadOnly other As String = Path.Combine(Path.GetTempPath(), "ValleZo.Tests")
     Private ReadOnly OK As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.OK
     Private ReadOnly Cancel As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Cancel
@@ -123,8 +124,8 @@ Public Class JobTests
         Sql("insert into stock values(5, 0)")
         Dim w = Window(False)
         w.fd1.SelectedPath = other
-        Dim copy = Path.Combine(other, "Account-1819_" + Replace(Now.Date, "/", "-") + ".mdb")
-        Assert.Equal("Successfully BackUp Completed. Backup File=" + other + "\Account-1819_" + Replace(Now.Date, "/", "-") + ".mdb", Click(w.backups, OK, OK, OK).Last())
+        Dim copy = Path.Combine(other, backupName)
+        Assert.Equal("Successfully BackUp Completed. Backup File=" + other + "\" + backupName, Click(w.backups, OK, OK, OK).Last())
         Assert.Equal(File.ReadAllBytes(data), File.ReadAllBytes(saved))
         Assert.Equal(File.ReadAllBytes(data), File.ReadAllBytes(copy))
     End Sub
